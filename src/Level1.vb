@@ -215,9 +215,12 @@ Public Class Level1
 
         ' Only Boden1's top (y 270) counts as resting height here, so any other height rearms
         ' Timerdown and the fall goes on one 30 px step per tick. On Boden3 it is rearmed every
-        ' tick, but that tick finds the platform and leaves the figure where it is.
+        ' tick, but that tick finds the platform and leaves the figure where it is. At 270 it is
+        ' stopped, so it cannot drop a figure that Timerdown2 or Timerdown3 has landed.
         If Not Figur.Bottom = Boden1.Top Then
             Timerdown.Enabled = True
+        Else
+            Timerdown.Enabled = False
         End If
         ' The match is exact, so the figure's Left has to reach 570 with its step size and its
         ' bottom has to rest at 270.

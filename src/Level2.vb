@@ -240,11 +240,14 @@ Public Class Level2
         End If
 
         ' Only the height is compared. Any Bottom other than 270 arms the 250 ms fall timer, for
-        ' every character, even while Timerdown2 or Timerdown3 is also running.
+        ' every character, even while Timerdown2 or Timerdown3 is also running. At 270 it is
+        ' stopped, so it cannot drop a figure that one of those has landed.
         If Figur.Bottom <> Boden1.Top Then
             '---Wenn der Spieler Bodenlos ist dann führe nichts aus wenn aber der Spieler sich nicht auf den Boden befindet so soll er nach unten fallen
             '   Deswegen dann den Timer aktivieren der den spieler sofort runterzieht.
             Timerdown.Enabled = True
+        Else
+            Timerdown.Enabled = False
         End If
 
         ' Needs an exact match with the gate, i.e. Left 570 and Bottom 270.
