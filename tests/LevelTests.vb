@@ -1,5 +1,3 @@
-Imports Res = jump_n_runner.My.Resources.Resources
-
 Public Class LevelTests
     Inherits GameTest
 
