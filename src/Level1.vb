@@ -57,7 +57,7 @@ Public Class Level1
             End If
             Bodencheck()
         ElseIf Charselect.Charakter = 2 Then
-            If Laufsperre.Enabled = True Then
+            If Laufsperre2.Enabled = True Then
 
             Else
                 If e.KeyCode = Keys.Right Then
@@ -97,7 +97,7 @@ Public Class Level1
             Bodencheck()
         End If
         If Charselect.Charakter = 3 Then
-            If Laufsperre2.Enabled = True Then
+            If Laufsperre.Enabled = True Then
 
             Else
                 If e.KeyCode = Keys.Right Then
@@ -136,7 +136,7 @@ Public Class Level1
             Bodencheck()
         End If
         If Charselect.Charakter = 4 Then
-            If Laufsperre2.Enabled = True Then
+            If Laufsperre.Enabled = True Then
 
             Else
                 If e.KeyCode = Keys.Right Then

@@ -60,7 +60,7 @@ Public Class Level2
             End If
             Bodencheck() '--------Prüfen ob der Spieler auf den Boden ist oder auf den unteren punkt sich befindet.
         ElseIf Charselect.Charakter = 2 Then
-            If Laufsperre.Enabled = True Then
+            If Laufsperre2.Enabled = True Then
                 'Wenn lauftsperre True ist auch hier nichts tun.
             Else
                 ' Character 2 moves 10 per step. Laufsperre2 runs only 2 ms.
@@ -101,7 +101,7 @@ Public Class Level2
         End If
 
         If Charselect.Charakter = 3 Then
-            If Laufsperre2.Enabled = True Then
+            If Laufsperre.Enabled = True Then
                 'Wenn lauftsperre True ist auch hier nichts tun.
             Else
                 If e.KeyCode = Keys.Right Then '-----Rechts---
@@ -142,7 +142,7 @@ Public Class Level2
         End If
 
         If Charselect.Charakter = 4 Then
-            If Laufsperre2.Enabled = True Then
+            If Laufsperre.Enabled = True Then
                 'Wenn lauftsperre True ist auch hier nichts tun.
             Else
                 If e.KeyCode = Keys.Right Then '-----Rechts---

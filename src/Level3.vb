@@ -77,7 +77,7 @@ Public Class Level3
         ElseIf Charselect.Charakter = 2 Then
 
 
-            If Laufsperre.Enabled = True Then
+            If Laufsperre2.Enabled = True Then
 
 
             Else
@@ -130,7 +130,7 @@ Public Class Level3
         If Charselect.Charakter = 3 Then
 
 
-            If Laufsperre2.Enabled = True Then
+            If Laufsperre.Enabled = True Then
 
 
             Else
@@ -185,7 +185,7 @@ Public Class Level3
         If Charselect.Charakter = 4 Then
 
 
-            If Laufsperre2.Enabled = True Then
+            If Laufsperre.Enabled = True Then
 
 
             Else

@@ -30,6 +30,15 @@ Public Class LevelTests
             Next
             Assert.Equal(New Point(0, 240), level.Figur.Location)
             Assert.False(level.Timerdown.Enabled Or level.Timerdown2.Enabled Or level.Timerdown3.Enabled)
+            Forms.Level2 = Nothing
+            Forms.Level3 = Nothing
+            For Each walked In New Form() {level, Forms.Level2, Forms.Level3}
+                Press(walked, Keys.Left)
+                Press(walked, Keys.Left)
+            Next
+            Assert.Equal(-steps(c), level.Figur.Left)
+            Assert.Equal(-steps(c), Forms.Level2.Figur.Left)
+            Assert.Equal(-steps(c), Forms.Level3.Figur.Left)
         Next
     End Sub
 
