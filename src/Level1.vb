@@ -222,9 +222,9 @@ Public Class Level1
         Else
             Timerdown.Enabled = False
         End If
-        ' The match is exact, so the figure's Left has to reach 570 with its step size and its
-        ' bottom has to rest at 270.
-        If Figur.Bottom = Gate.Bottom And Figur.Left = Gate.Left And Figur.Right = Gate.Right Then
+        ' The figure's Left has to reach or pass 570 (the Car's 60 px steps go from 540 to 600) and
+        ' its bottom has to rest at 270.
+        If Figur.Bottom = Gate.Bottom And Figur.Left >= Gate.Left Then
             ' The position is reset before hiding, so coming back to this form starts at the spawn
             ' point.
             Figur.Left = 0

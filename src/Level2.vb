@@ -213,8 +213,8 @@ Public Class Level2
     End Sub
 
     ''' <summary>
-    ''' All checks use exact pixel values, so positions must stay multiples of the step sizes or the
-    ''' deadly tiles and the gate are never matched.
+    ''' The hazard checks use exact pixel values, so positions must stay multiples of the step sizes
+    ''' or the deadly tiles are never matched. The gate counts from its Left on.
     ''' </summary>
     Private Sub Bodencheck()
         ' deth is the pit under Boden3 (x 240 to 360). Only standing at Bottom 270 inside it
@@ -250,8 +250,8 @@ Public Class Level2
             Timerdown.Enabled = False
         End If
 
-        ' Needs an exact match with the gate, i.e. Left 570 and Bottom 270.
-        If Figur.Bottom = Gate.Bottom And Figur.Left = Gate.Left And Figur.Right = Gate.Right Then
+        ' Needs Bottom 270 and Left 570 or more, which the Car's 60 px steps reach at 600.
+        If Figur.Bottom = Gate.Bottom And Figur.Left >= Gate.Left Then
             ' Reset before hiding so the level starts at the beginning when shown again.
             Figur.Left = 0
             Figur.Top = 240

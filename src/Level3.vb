@@ -330,9 +330,9 @@ Public Class Level3
             Timerdown.Enabled = True
         End If
 
-        ' The gate needs an exact match: Left 270 and Bottom 60, so Figur must stand on Boden3
-        ' directly under the gate.
-        If Figur.Bottom = Gate.Bottom And Figur.Left = Gate.Left And Figur.Right = Gate.Right Then
+        ' The gate needs Bottom 60 and Left 270 or more within Boden3, so Figur must stand on
+        ' Boden3 at or past the gate (the Car's 60 px steps go from 240 to 300).
+        If Figur.Bottom = Gate.Bottom And Figur.Left >= Gate.Left And Figur.Right <= Boden3.Right Then
             Figur.Left = 0
             Figur.Top = 240
             MsgBox("Level Geschaft! Neue folgen auf levels.example!")

@@ -77,15 +77,26 @@ Public Class LevelTests
             Assert.False(Forms.Level1.Visible)
             Assert.Equal(New Point(0, 240), Forms.Level1.Figur.Location)
         Next
+        Forms.Charselect.Charakter = 3
+        Forms.Level2.Hide()
+        Forms.Level1.Show()
+        Forms.Level1.Figur.Location = New Point(540, 240)
+        Walk(Forms.Level1, Keys.Right)
+        Assert.True(Forms.Level2.Visible)
     End Sub
 
     <Fact>
-    Sub Level2SecondHazardUnlocksCar()
+    Sub Level2SecondHazardUnlocksCarAndGateEndsLevel()
         Forms.Charselect.Charakter = 1
         Settings.Charakters = 1
         Assert.Equal(2, Answering(Sub() Walk(Forms.Level2, Keys.Right, 3)))
         Assert.Equal(2, Settings.Charakters)
         Assert.Equal(New Point(0, 240), Forms.Level2.Figur.Location)
+        Forms.Charselect.Charakter = 3
+        Forms.Level2.Show()
+        Forms.Level2.Figur.Location = New Point(540, 240)
+        Walk(Forms.Level2, Keys.Right)
+        Assert.False(Forms.Level2.Visible)
     End Sub
 
     <Fact>
@@ -100,6 +111,11 @@ Public Class LevelTests
                   End Sub)
         Assert.Equal(3, Settings.Charakters)
         Assert.Equal(150, level.Figur.Bottom)
+        level.Show()
+        level.Figur.Location = New Point(240, 30)
+        Assert.Equal(1, Answering(Sub() Walk(level, Keys.Right)))
+        Assert.False(level.Visible)
+        Forms.Charselect.Charakter = 3
         level.Show()
         level.Figur.Location = New Point(240, 30)
         Assert.Equal(1, Answering(Sub() Walk(level, Keys.Right)))
