@@ -90,8 +90,8 @@ Public Class Charselect
             MsgBox("Reloading erfolgreich!")
 
         ElseIf e.KeyCode = Keys.N Then
-                ' Only the stored count is cleared; alwc1 keeps its value until Load or the R key
-                ' reads it again.
+                ' The stored count and alwc1 are cleared, so only character 1 is selectable again.
+                alwc1 = 0
                 My.Settings.Charakters = 0
                 My.Settings.Save()
                 My.Settings.Reload()
@@ -130,6 +130,7 @@ Public Class Charselect
     End Sub
 
     Private Sub NewGame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewGame.Click
+        alwc1 = 0
         My.Settings.Charakters = 0
         My.Settings.Save()
         My.Settings.Reload()
