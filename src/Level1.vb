@@ -1,6 +1,6 @@
 Public Class Level1
     Dim rl As Integer = 0
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Laufsperre.Tick
+    Private Sub Laufsperre_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Laufsperre.Tick
         ' This timer is one-shot: each arrow press locks walking for the 250 ms interval, which
         ' limits the walk rate.
         Laufsperre.Enabled = False

@@ -8,11 +8,11 @@ Public Class Level2
     ''' shared by left and right.
     ''' </summary>
     Dim rl As Integer = 0
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Laufsperre.Tick
+    Private Sub Laufsperre_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Laufsperre.Tick
         Laufsperre.Enabled = False
     End Sub
 
-    Private Sub Level1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Level2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Processing continues after hiding. Space matches no arrow key, so only Bodencheck runs.
         If e.KeyCode = Keys.Space Then
             LevelSelect.Show()
