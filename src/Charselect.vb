@@ -1,9 +1,9 @@
 Public Class Charselect
     ''' <summary>
-    ''' alwc1 is the unlock level: at level n, NumPad1 to NumPad(n+1) are accepted, so 0 allows one
+    ''' The unlock level: at level n, NumPad1 to NumPad(n+1) are accepted, so 0 allows one
     ''' character and 3 allows all four.
     ''' </summary>
-    Dim alwc1 As Integer
+    Dim unlockLevel As Integer
     Public Charakter As Integer
 
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
@@ -14,7 +14,7 @@ Public Class Charselect
 
         ' Keys above the unlock level are ignored, so at level 2 NumPad4 does nothing and the form
         ' stays open.
-        If alwc1 = 0 Then
+        If unlockLevel = 0 Then
             If e.KeyCode = Keys.NumPad1 Then
                 Charakter = 1
                 LevelSelect.Show()
@@ -22,7 +22,7 @@ Public Class Charselect
             Else
             End If
 
-        ElseIf alwc1 = 1 Then
+        ElseIf unlockLevel = 1 Then
             If e.KeyCode = Keys.NumPad1 Then
                 Charakter = 1
                 LevelSelect.Show()
@@ -34,7 +34,7 @@ Public Class Charselect
             Else
             End If
 
-        ElseIf alwc1 = 2 Then
+        ElseIf unlockLevel = 2 Then
             If e.KeyCode = Keys.NumPad1 Then
                 Charakter = 1
                 LevelSelect.Show()
@@ -50,7 +50,7 @@ Public Class Charselect
             Else
             End If
 
-        ElseIf alwc1 = 3 Then
+        ElseIf unlockLevel = 3 Then
             If e.KeyCode = Keys.NumPad1 Then
                 Charakter = 1
                 LevelSelect.Show()
@@ -72,17 +72,17 @@ Public Class Charselect
         Else
         End If
 
-        ' Only stored values 1 to 3 change alwc1; any other value keeps the current level, and the
+        ' Only stored values 1 to 3 change unlockLevel; any other value keeps the current level, and the
         ' message shows either way.
         If e.KeyCode = Keys.R Then
             If My.Settings.Charakters = 1 Then
-                alwc1 = 1
+                unlockLevel = 1
             Else
                 If My.Settings.Charakters = 2 Then
-                    alwc1 = 2
+                    unlockLevel = 2
                 Else
                     If My.Settings.Charakters = 3 Then
-                        alwc1 = 3
+                        unlockLevel = 3
                     Else
                     End If
                 End If
@@ -90,8 +90,8 @@ Public Class Charselect
             MsgBox("Reloading erfolgreich!")
 
         ElseIf e.KeyCode = Keys.N Then
-                ' The stored count and alwc1 are cleared, so only character 1 is selectable again.
-                alwc1 = 0
+                ' The stored count and unlockLevel are cleared, so only character 1 is selectable again.
+                unlockLevel = 0
                 My.Settings.Charakters = 0
                 My.Settings.Save()
                 My.Settings.Reload()
@@ -110,17 +110,17 @@ Public Class Charselect
 
     Private Sub Charselect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Same mapping as the R key; a stored 0 leaves alwc1 at 0, so only character 1 is
+        ' Same mapping as the R key; a stored 0 leaves unlockLevel at 0, so only character 1 is
         ' selectable.
         If My.Settings.Charakters = 1 Then
-            alwc1 = 1
+            unlockLevel = 1
 
         Else
             If My.Settings.Charakters = 2 Then
-                alwc1 = 2
+                unlockLevel = 2
             Else
                 If My.Settings.Charakters = 3 Then
-                    alwc1 = 3
+                    unlockLevel = 3
                 Else
                 End If
             End If
@@ -130,7 +130,7 @@ Public Class Charselect
     End Sub
 
     Private Sub NewGame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewGame.Click
-        alwc1 = 0
+        unlockLevel = 0
         My.Settings.Charakters = 0
         My.Settings.Save()
         My.Settings.Reload()
