@@ -1,5 +1,5 @@
 Public Class Level1
-    Dim rl As Integer = 0
+    Dim walkFrame As Integer = 0
     Private Sub Laufsperre_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Laufsperre.Tick
         ' This timer is one-shot: each arrow press locks walking for the 250 ms interval, which
         ' limits the walk rate.
@@ -19,25 +19,25 @@ Public Class Level1
 
             Else
                 If e.KeyCode = Keys.Right Then
-                    ' rl alternates between two images on each step to animate walking. Both
+                    ' walkFrame alternates between two images on each step to animate walking. Both
                     ' directions share it.
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Player12
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Player1
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left = Figur.Left + 30
                     Laufsperre.Enabled = True
                 End If
                 If e.KeyCode = Keys.Left Then
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Player22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Player2
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left = Figur.Left - 30
                     Laufsperre.Enabled = True
@@ -61,23 +61,23 @@ Public Class Level1
 
             Else
                 If e.KeyCode = Keys.Right Then
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Ball12
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Ball1
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left = Figur.Left + 10
                     Laufsperre2.Enabled = True
                 End If
                 If e.KeyCode = Keys.Left Then
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Ball22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Ball2
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left = Figur.Left - 10
                     Laufsperre2.Enabled = True
@@ -101,23 +101,23 @@ Public Class Level1
 
             Else
                 If e.KeyCode = Keys.Right Then
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Car1
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Car21
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left = Figur.Left + 60
                     Laufsperre.Enabled = True
                 End If
                 If e.KeyCode = Keys.Left Then
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Car22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Car12
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left = Figur.Left - 60
                     Laufsperre.Enabled = True
@@ -140,23 +140,23 @@ Public Class Level1
 
             Else
                 If e.KeyCode = Keys.Right Then
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Quote1
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Quote12
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left = Figur.Left + 30
                     Laufsperre.Enabled = True
                 End If
                 If e.KeyCode = Keys.Left Then
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Quote2
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Quote22
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left = Figur.Left - 30
                     Laufsperre.Enabled = True

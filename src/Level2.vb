@@ -7,7 +7,7 @@ Public Class Level2
     ''' Alternates between 0 and 1 on every step, so the two images of a character take turns. It is
     ''' shared by left and right.
     ''' </summary>
-    Dim rl As Integer = 0
+    Dim walkFrame As Integer = 0
     Private Sub Laufsperre_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Laufsperre.Tick
         Laufsperre.Enabled = False
     End Sub
@@ -26,24 +26,24 @@ Public Class Level2
                 'Wenn lauftsperre True ist auch hier nichts tun.
             Else
                 If e.KeyCode = Keys.Right Then '-----Rechts---
-                    If rl = 0 Then '----Temp Variable---
+                    If walkFrame = 0 Then '----Temp Variable---
                         Figur.Image = My.Resources.Player12
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Player1
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left += 30
                     Laufsperre.Enabled = True
                 End If
 
                 If e.KeyCode = Keys.Left Then 'Gleiches prinzip wie bei rechts aber in Die andere Richtung.
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Player22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Player2
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left -= 30
                     Laufsperre.Enabled = True
@@ -65,24 +65,24 @@ Public Class Level2
             Else
                 ' Character 2 moves 10 per step. Laufsperre2 runs only 2 ms.
                 If e.KeyCode = Keys.Right Then '-----Rechts---
-                    If rl = 0 Then '----Temp Variable---
+                    If walkFrame = 0 Then '----Temp Variable---
                         Figur.Image = My.Resources.Ball12
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Ball1
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left += 10
                     Laufsperre2.Enabled = True
                 End If
 
                 If e.KeyCode = Keys.Left Then 'Gleiches prinzip wie bei rechts aber in Die andere Richtung.
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Ball22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Ball2
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left -= 10
                     Laufsperre2.Enabled = True
@@ -105,12 +105,12 @@ Public Class Level2
                 'Wenn lauftsperre True ist auch hier nichts tun.
             Else
                 If e.KeyCode = Keys.Right Then '-----Rechts---
-                    If rl = 0 Then '----Temp Variable---
+                    If walkFrame = 0 Then '----Temp Variable---
                         Figur.Image = My.Resources.Car1
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Car21
-                        rl = 0
+                        walkFrame = 0
                     End If
                     ' Character 3 moves 60, two grid cells per key press.
                     Figur.Left += 60
@@ -118,12 +118,12 @@ Public Class Level2
                 End If
 
                 If e.KeyCode = Keys.Left Then 'Gleiches prinzip wie bei rechts aber in Die andere Richtung.
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Car22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Car12
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left -= 60
                     Laufsperre.Enabled = True
@@ -146,24 +146,24 @@ Public Class Level2
                 'Wenn lauftsperre True ist auch hier nichts tun.
             Else
                 If e.KeyCode = Keys.Right Then '-----Rechts---
-                    If rl = 0 Then '----Temp Variable---
+                    If walkFrame = 0 Then '----Temp Variable---
                         Figur.Image = My.Resources.Quote1
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Quote12
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left += 30
                     Laufsperre.Enabled = True
                 End If
 
                 If e.KeyCode = Keys.Left Then 'Gleiches prinzip wie bei rechts aber in Die andere Richtung.
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Quote2
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Quote22
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left -= 30
                     Laufsperre.Enabled = True

@@ -1,7 +1,7 @@
 Public Class Level3
     Dim msgbug As Boolean
 
-    Private rl As Integer = 0
+    Private walkFrame As Integer = 0
 
     Private Sub Laufsperre_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Laufsperre.Tick
         Laufsperre.Enabled = False
@@ -27,14 +27,14 @@ Public Class Level3
             Else
                 If e.KeyCode = Keys.Right Then
                     msgbug = False
-                    ' rl switches between two sprites on each step to animate walking. It is
+                    ' walkFrame switches between two sprites on each step to animate walking. It is
                     ' shared by both directions and all characters.
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Player12
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Player1
-                        rl = 0
+                        walkFrame = 0
                     End If
                     ' A step of 30 matches Figur's width and the platform grid, so the
                     ' exact-equality tests in Bodencheck stay reachable.
@@ -46,12 +46,12 @@ Public Class Level3
 
                 If e.KeyCode = Keys.Left Then
                     msgbug = False
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Player22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Player2
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left -= 30
 
@@ -83,12 +83,12 @@ Public Class Level3
             Else
                 If e.KeyCode = Keys.Right Then
                     msgbug = False
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Ball12
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Ball1
-                        rl = 0
+                        walkFrame = 0
                     End If
 
                     ' This character moves in 10 px steps, so it can stop between the 30 px grid
@@ -101,12 +101,12 @@ Public Class Level3
                 If e.KeyCode = Keys.Left Then
                     msgbug = False
 
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Ball22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Ball2
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left -= 10
 
@@ -136,12 +136,12 @@ Public Class Level3
             Else
                 If e.KeyCode = Keys.Right Then
                     msgbug = False
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Car1
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Car21
-                        rl = 0
+                        walkFrame = 0
                     End If
 
                     ' This character moves in 60 px steps, two grid cells at a time.
@@ -152,12 +152,12 @@ Public Class Level3
 
                 If e.KeyCode = Keys.Left Then
                     msgbug = False
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Car22
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Car12
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left -= 60
 
@@ -191,12 +191,12 @@ Public Class Level3
             Else
                 If e.KeyCode = Keys.Right Then
                     msgbug = False
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Quote1
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Quote12
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left += 30
 
@@ -205,12 +205,12 @@ Public Class Level3
 
                 If e.KeyCode = Keys.Left Then
                     msgbug = False
-                    If rl = 0 Then
+                    If walkFrame = 0 Then
                         Figur.Image = My.Resources.Quote2
-                        rl = 1
+                        walkFrame = 1
                     Else
                         Figur.Image = My.Resources.Quote22
-                        rl = 0
+                        walkFrame = 0
                     End If
                     Figur.Left -= 30
 
