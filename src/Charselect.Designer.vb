@@ -23,7 +23,7 @@ Partial Class Charselect
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Label1 = New System.Windows.Forms.Label
-        Me.Label2 = New System.Windows.Forms.Label
+        Me.Reactivate = New System.Windows.Forms.Label
         Me.Car = New System.Windows.Forms.PictureBox
         Me.Ball = New System.Windows.Forms.PictureBox
         Me.Joiman = New System.Windows.Forms.PictureBox
@@ -45,15 +45,15 @@ Partial Class Charselect
         Me.Label1.TabIndex = 3
         Me.Label1.Text = "Characterauswahl"
         '
-        'Label2
+        'Reactivate
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(8, 271)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(97, 20)
-        Me.Label2.TabIndex = 4
-        Me.Label2.Text = "Reaktivieren"
+        Me.Reactivate.AutoSize = True
+        Me.Reactivate.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Reactivate.Location = New System.Drawing.Point(8, 271)
+        Me.Reactivate.Name = "Reactivate"
+        Me.Reactivate.Size = New System.Drawing.Size(97, 20)
+        Me.Reactivate.TabIndex = 4
+        Me.Reactivate.Text = "Reaktivieren"
         '
         'Car
         '
@@ -109,7 +109,7 @@ Partial Class Charselect
         Me.ClientSize = New System.Drawing.Size(300, 300)
         Me.Controls.Add(Me.NewGame)
         Me.Controls.Add(Me.Quote)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Reactivate)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Car)
         Me.Controls.Add(Me.Ball)
@@ -130,7 +130,7 @@ Partial Class Charselect
     Friend WithEvents Ball As System.Windows.Forms.PictureBox
     Friend WithEvents Car As System.Windows.Forms.PictureBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Reactivate As System.Windows.Forms.Label
     Friend WithEvents Quote As System.Windows.Forms.PictureBox
     Friend WithEvents NewGame As System.Windows.Forms.Label
 End Class

@@ -102,7 +102,7 @@ Public Class Charselect
     End Sub
 
 
-    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
+    Private Sub Reactivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reactivate.Click
         My.Settings.Reload()
 
 

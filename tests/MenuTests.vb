@@ -63,7 +63,7 @@ Public Class MenuTests
         Assert.Equal(0, Settings.Charakters)
 
         Settings.Charakters = 2
-        Raise(Forms.Charselect.Label2, "OnClick", EventArgs.Empty)
+        Raise(Forms.Charselect.Reactivate, "OnClick", EventArgs.Empty)
         Assert.Equal(0, Settings.Charakters)
     End Sub
 
